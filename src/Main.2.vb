@@ -119,7 +119,7 @@ Partial Public Class Main
     Friend LicFile As String = "docs\MyHealthSnapShot-EULA.rtf"
     Friend DocFile As String = "docs\Documentation.htm"
     Friend PicOutFile As String = "MyPicId.jpg"
-    Friend WrtPicOutFile As String = "prt\" & PicOutFile
+    Friend WrtPicOutFile As String = Path.Combine("prt", PicOutFile)
     Friend HTMLOutFile As String = "prt\mysnapshot.html"
     Friend XMLOutFile As String = "xfr\mysnapshot.xml"
     Friend HTMLOutCSS As String = "style/mysnapshot.css"
@@ -158,14 +158,14 @@ Partial Public Class Main
                     SaveFileDialog1.InitialDirectory = Application.StartupPath
                     If SaveFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
                         HRFile = SaveFileDialog1.FileName
-                        FileSabeMenuItem.PerformClick()
+                        SaveMySSMenuItem.PerformClick()
                     End If
                     Exit Select
                 Case Keys.L 'Ctrl-L means load a file from anywhere
                     OpenFileDialog2.InitialDirectory = Application.StartupPath
                     If OpenFileDialog2.ShowDialog() = Windows.Forms.DialogResult.OK Then
                         HRFile = OpenFileDialog2.FileName
-                        FileOpenMenuItem.PerformClick()
+                        OpenMySSToolStripMenuItem.PerformClick()
                     End If
                     Exit Select
                 Case Keys.H

@@ -35,29 +35,27 @@ Public Class StartTests
     <Fact>
     Public Sub AboutShowsProductVersionCopyrightCompanyAndDescription()
         Ui.Run(Sub()
-                   Dim main = MyProject.Forms.Main
-                   main.Show()
-                   Dim shown As String() = Nothing
+                   Dim main = Shown()
+                   Dim labels As String() = Nothing
                    Dim ui As New Ui(Sub(f)
                                         Dim a = DirectCast(f, MyHealthSnapShot.AboutHealthSnapShot)
-                                        shown = {a.LabelProductName.Text, a.LabelVersion.Text, a.LabelCopyright.Text, a.LabelCompanyName.Text, a.TextBoxDescription.Text}
+                                        labels = {a.LabelProductName.Text, a.LabelVersion.Text, a.LabelCopyright.Text, a.LabelCompanyName.Text, a.TextBoxDescription.Text}
                                         a.OKButton.PerformClick()
                                     End Sub)
                    main.HelpAboutMenuItem.PerformClick()
                    ui.Done()
-                   Assert.Equal("My Health Snapshot", shown(0))
-                   Assert.Equal("Version 3.3.0.0", shown(1))
-                   Assert.Contains("Pellania Inc.", shown(2))
-                   Assert.Equal("Pellania Inc.", shown(3))
-                   Assert.Contains("health record", shown(4))
+                   Assert.Equal("My Health Snapshot", labels(0))
+                   Assert.Equal("Version 3.3.0.0", labels(1))
+                   Assert.Contains("Pellania Inc.", labels(2))
+                   Assert.Equal("Pellania Inc.", labels(3))
+                   Assert.Contains("health record", labels(4))
                End Sub)
     End Sub
 
     <Fact>
     Public Sub BirthDateShowsAgeAndGenderLetterBecomesWord()
         Ui.Run(Sub()
-                   Dim main = MyProject.Forms.Main
-                   main.Show()
+                   Dim main = Shown()
                    main.DateTimePicDoB.Value = Today.AddYears(-40).AddDays(1)
                    Assert.Equal("39", main.Label9.Text)
                    For Each pair In {({"m", "Male"}), ({"f", "Female"}), ({"x", ""})}
@@ -71,8 +69,7 @@ Public Class StartTests
     <Fact>
     Public Sub TextTabsTakeTextClearAndMarkTheirTitle()
         Ui.Run(Sub()
-                   Dim m = MyProject.Forms.Main
-                   m.Show()
+                   Dim m = Shown()
                    Dim tabs = {Tuple.Create(m.TabAllergies, m.txtAllergies, m.btnAllClear, "Allergies"),
                                Tuple.Create(m.TabCondition, m.txtGC, m.btnGCDelete, "General Condition"),
                                Tuple.Create(m.TabDiet, m.txtDiet, m.btnDietClear, "Diet"),
@@ -95,8 +92,7 @@ Public Class StartTests
     <Fact>
     Public Sub KeysShowHelpAndEnvironmentAndQuitAsksFirst()
         Ui.Run(Sub()
-                   Dim main = MyProject.Forms.Main
-                   main.Show()
+                   Dim main = Shown()
                    Dim ui As New Ui(Ui.Ok, Ui.Ok, Ui.Cancel, Ui.Ok)
                    Ui.Raise(main, "OnKeyDown", New KeyEventArgs(Keys.Control Or Keys.H))
                    Ui.Raise(main, "OnKeyDown", New KeyEventArgs(Keys.Control Or Keys.E))
