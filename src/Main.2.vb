@@ -259,7 +259,16 @@ Partial Public Class Main
     End Sub
 
     Private Sub HelpIntroductionMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HelpIntroductionMenuItem.Click
-        System.Diagnostics.Process.Start(DocFile)
+        OpenDocument(DocFile)
+    End Sub
+
+    ' Mono can't start a document itself, so on Unix xdg-open hands it to the browser.
+    Private Sub OpenDocument(ByVal Doc As String)
+        If Environment.OSVersion.Platform = PlatformID.Unix Then
+            System.Diagnostics.Process.Start("xdg-open", Path.GetFullPath(Doc.Replace("\", "/")))
+        Else
+            System.Diagnostics.Process.Start(Doc)
+        End If
     End Sub
 
     Private Sub HelpLicenseMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HelpLicenseMenuItem.Click

@@ -456,9 +456,8 @@ Partial Public Class Main
             ' when the page loads.
             swOut.Close()
 
-            ' Starting a file path opens it with the program registered for its extension,
-            ' normally the default browser for an HTML file.
-            System.Diagnostics.Process.Start(HTMLOutFile)
+            ' The page opens with the program registered for its extension, normally the browser.
+            OpenDocument(HTMLOutFile)
 
         End With
     End Sub
