@@ -5,8 +5,8 @@ Imports MyHealthSnapShot
 Public Class PrintTests
 
     ''' <summary>Points $BROWSER at a script that records what xdg-open hands it; returns the record's path.</summary>
-    Private Shared Function Browser() As String
-        Dim log = Temp("browser.log"), script = Temp("browser.sh")
+    Private Shared Function Browser(name As String) As String
+        Dim log = Temp(name & ".log"), script = Temp(name & ".sh")
         File.WriteAllText(script, "#!/bin/sh" & vbLf & "echo ""$1"" >> " & log & vbLf)
         Process.Start("chmod", "+x " & script).WaitForExit()
         Environment.SetEnvironmentVariable("BROWSER", script)
@@ -35,7 +35,7 @@ Public Class PrintTests
 
     <Fact>
     Public Sub PrintToBrowserWritesEverySectionAndOpensThePage()
-        Dim log = Browser()
+        Dim log = Browser("browser1")
         Ui.Run(Sub()
                    Dim page = Printed(Filled())
                    For Each part In {"<link href=""style/mysnapshot.css""", "<img src=""MyPicId.jpg""", "<p>FirstName value MiddleName value LastName value</p>",
@@ -55,7 +55,7 @@ Public Class PrintTests
 
     <Fact>
     Public Sub PrintBoxesLimitTheRowsPrinted()
-        Browser()
+        Browser("browser2")
         Ui.Run(Sub()
                    Dim m = Filled()
                    For i = 1 To 2
@@ -78,7 +78,7 @@ Public Class PrintTests
 
     <Fact>
     Public Sub BmiClassFollowsGender()
-        Browser()
+        Browser("browser3")
         Ui.Run(Sub()
                    Dim m = Filled()
                    m.BMIList(0).BMIWeight = 230
@@ -91,7 +91,7 @@ Public Class PrintTests
 
     <Fact>
     Public Sub EmptyContactsPhysiciansHospitalAndInsuranceAreFlagged()
-        Browser()
+        Browser("browser4")
         Ui.Run(Sub()
                    Dim m = Shown()
                    m.txtFirstName.Text = "Only"
@@ -120,7 +120,7 @@ Public Class PrintTests
 
     <Fact>
     Public Sub IntroductionOpensTheDocumentation()
-        Dim log = Browser()
+        Dim log = Browser("browser5")
         Ui.Run(Sub() Shown().HelpIntroductionMenuItem.PerformClick())
         Assert.Equal(Path.GetFullPath("docs/Documentation.htm"), Opened(log))
         Assert.Contains("Ctrl-L", File.ReadAllText("docs/Documentation.htm"))
