@@ -508,7 +508,7 @@ endofrecprocessing:
 
         With DialogVitalsForm
 
-            VitalsRec.VitalsDateTime = fnFormDateTime(CDate(.dtpVitDate.Text), CDate(.dtpVitTime.Text))
+            VitalsRec.VitalsDateTime = fnFormDateTime(.dtpVitDate.Value, .dtpVitTime.Value)
 
             With .txtVitSystolic
                 ' In Visual Basic an empty string compares equal to Nothing, so an empty box

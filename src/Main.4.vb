@@ -246,7 +246,7 @@ Partial Public Class Main
         Dbfdat = DialogBMIForm
 
         With BMIRec
-            .BMIDateTime = fnFormDateTime(Dbfdat.dtpBMIDate.Text, Dbfdat.dtpBMITime.Text)
+            .BMIDateTime = fnFormDateTime(Dbfdat.dtpBMIDate.Value, Dbfdat.dtpBMITime.Value)
             With Dbfdat.txtBMIWeight
                 ' In Visual Basic an empty string equals Nothing, so an empty box also stores -1.
                 If .Text = Nothing Then
@@ -717,7 +717,7 @@ Partial Public Class Main
         Dlfdat = DialogLabsForm
 
         With LabsRec
-            .LabsDateTime = fnFormDateTime(Dlfdat.dtpLabsDate.Text, Dlfdat.dtpLabsTime.Text)
+            .LabsDateTime = fnFormDateTime(Dlfdat.dtpLabsDate.Value, Dlfdat.dtpLabsTime.Value)
             ' The dialog's type text is stored in the short form returned by fnProcTypeShrink.
             .LabsType = fnProcTypeShrink(Dlfdat.cmbLabsType.Text).ToString()
             .LabsDesc = Dlfdat.txtLabsDesc.Text

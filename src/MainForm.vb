@@ -26,8 +26,8 @@ Partial Public Class Main
                 Case "Add"
                     With .SubItems
                         .Add(LabsRec.LabsType.ToString)
-                        .Add(LabsRec.LabsDesc.ToString)
-                        .Add(LabsRec.LabsComment.ToString)
+                        .Add(LabsRec.LabsDesc)
+                        .Add(LabsRec.LabsComment)
                     End With
                 Case "Update"
                     With .SubItems

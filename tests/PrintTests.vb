@@ -110,10 +110,10 @@ Public Class PrintTests
         Ui.Run(Sub()
                    File.Delete("prt/mysnapshot.html")
                    Dim m = Filled()
-                   Dim ui As New Ui()
+                   Dim answers As New Ui()
                    m.FilePrintMenuItem.PerformClick()
-                   ui.Done()
-                   Assert.StartsWith("You must either SAVE or OPEN a record before attempting", ui.Texts.Single())
+                   answers.Done()
+                   Assert.StartsWith("You must either SAVE or OPEN a record before attempting", answers.Texts.Single())
                    Assert.False(File.Exists("prt/mysnapshot.html"))
                End Sub)
     End Sub
@@ -131,12 +131,12 @@ Public Class PrintTests
         Ui.Run(Sub()
                    Dim m = Shown()
                    Dim text As String = Nothing
-                   Dim ui As New Ui(Sub(f)
+                   Dim answers As New Ui(Sub(f)
                                         text = DirectCast(f, DialogLicForm).rtbLicAgmt.Text
                                         Ui.Ok(f)
                                     End Sub)
                    m.HelpLicenseMenuItem.PerformClick()
-                   ui.Done()
+                   answers.Done()
                    Assert.Contains("My Health Snapshot - End User License Agreement", text)
                    Assert.Contains("Pellania Inc.", text)
                    Assert.DoesNotContain("\par", text)

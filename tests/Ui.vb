@@ -61,6 +61,7 @@ Public Class Ui
     Private Sub Clock_Tick(sender As Object, e As EventArgs) Handles Clock.Tick
         For Each f As Form In New List(Of Form)(Application.OpenForms.Cast(Of Form)())
             If f.Modal AndAlso f.Visible AndAlso seen.Add(f) Then
+                AddHandler f.FormClosed, Sub() seen.Remove(f)
                 Texts.Add(If(f.GetType().Name = "MessageBoxForm", Field(Of String)(f, "msgbox_text"), f.Text))
                 If replies.Count > 0 Then replies.Dequeue()(f) Else Ok(f)
                 Exit For

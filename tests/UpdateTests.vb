@@ -21,15 +21,15 @@ Public Class UpdateTests
         Try
             Ui.Run(Sub()
                        Dim m = Shown()
-                       Dim ui As New Ui()
+                       Dim answers As New Ui()
                        For Each listing In {"My Health Snapshot=3.3.0.0", "Other=1.0" & vbLf & "My Health Snapshot=3.4.0.0", "Other=1.0"}
                            File.WriteAllText(catalog, listing)
                            m.CheckForUpdatesToolStripMenuItem.PerformClick()
                        Next
-                       ui.Done()
-                       Assert.StartsWith("You have the latest version of this product.", ui.Texts(0))
-                       Assert.StartsWith("A newer version exists: 3.4.0.0, visit pellania.com to download it.", ui.Texts(1))
-                       Assert.StartsWith("Could not find Product Listing in Catalog", ui.Texts(2))
+                       answers.Done()
+                       Assert.StartsWith("You have the latest version of this product.", answers.Texts(0))
+                       Assert.StartsWith("A newer version exists: 3.4.0.0, visit pellania.com to download it.", answers.Texts(1))
+                       Assert.StartsWith("Could not find Product Listing in Catalog", answers.Texts(2))
                    End Sub)
         Finally
             listener.Stop()
