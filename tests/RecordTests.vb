@@ -21,23 +21,30 @@ Public Class RecordTests
                End Sub)
     End Sub
 
-    <Fact>
-    Public Sub OtherSnapshotSavesAndOpensTheChosenFile()
-        Dim other = Temp("other.dat")
+    ''' <summary>
+    ''' Saves a filled record through save, its file dialog answered with path, then opens that file in a
+    ''' fresh window through open, which must show the whole record again.
+    ''' </summary>
+    Private Shared Sub SaveAndOpen(path As String, save As Action(Of Main), open As Action(Of Main))
         Ui.Run(Sub()
                    Dim m = Filled()
-                   Dim answers As New Ui(Ui.Choose(m.SaveFileDialog1, other))
-                   m.SaveOtherSSMenuItem.PerformClick()
+                   Dim answers As New Ui(Ui.Choose(m.SaveFileDialog1, path))
+                   save(m)
                    answers.Done()
-                   Assert.True(File.Exists(other))
+                   Assert.True(File.Exists(path))
                End Sub)
         Ui.Run(Sub()
                    Dim m = Shown()
-                   Dim answers As New Ui(Ui.Choose(m.OpenFileDialog2, other))
-                   m.OpenOtherSSToolStripMenuItem.PerformClick()
+                   Dim answers As New Ui(Ui.Choose(m.OpenFileDialog2, path))
+                   open(m)
                    answers.Done()
                    AssertFilled(m)
                End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub OtherSnapshotSavesAndOpensTheChosenFile()
+        SaveAndOpen(Temp("other.dat"), Sub(m) m.SaveOtherSSMenuItem.PerformClick(), Sub(m) m.OpenOtherSSToolStripMenuItem.PerformClick())
     End Sub
 
     <Fact>
@@ -78,21 +85,8 @@ Public Class RecordTests
 
     <Fact>
     Public Sub CtrlSSavesAndCtrlLOpensTheChosenFile()
-        Dim chosen = Temp("keys.dat")
-        Ui.Run(Sub()
-                   Dim m = Filled()
-                   Dim answers As New Ui(Ui.Choose(m.SaveFileDialog1, chosen))
-                   Ui.Raise(m, "OnKeyDown", New KeyEventArgs(Keys.Control Or Keys.S))
-                   answers.Done()
-                   Assert.True(File.Exists(chosen))
-               End Sub)
-        Ui.Run(Sub()
-                   Dim m = Shown()
-                   Dim answers As New Ui(Ui.Choose(m.OpenFileDialog2, chosen))
-                   Ui.Raise(m, "OnKeyDown", New KeyEventArgs(Keys.Control Or Keys.L))
-                   answers.Done()
-                   AssertFilled(m)
-               End Sub)
+        SaveAndOpen(Temp("keys.dat"), Sub(m) Ui.Raise(m, "OnKeyDown", New KeyEventArgs(Keys.Control Or Keys.S)),
+                    Sub(m) Ui.Raise(m, "OnKeyDown", New KeyEventArgs(Keys.Control Or Keys.L)))
     End Sub
 
     <Fact>
