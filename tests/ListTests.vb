@@ -24,6 +24,11 @@ Public Class ListTests
         Return list.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(column).Text).ToArray()
     End Function
 
+    ''' <summary>The texts of a row's cells after its first column.</summary>
+    Private Shared Function Values(row As ListViewItem) As String()
+        Return row.SubItems.Cast(Of ListViewItem.ListViewSubItem).Skip(1).Select(Function(c) c.Text).ToArray()
+    End Function
+
     Private Shared Sub SelectRows(list As ListView, ParamArray rows() As Integer)
         list.SelectedItems.Clear()
         For Each r In rows
@@ -78,7 +83,7 @@ Public Class ListTests
                    Drop(m.lvMedications, Csv("meds", "Name,Reason,Type,Dosage,When,Where,Comment", "Niacin,Cholesterol,RxP,500 mg,Night,Bath,flush",
                                              ",no name,OTC", "Odd,x,ABC", "Fish oil,Heart,OTC"))
                    Assert.Equal({"Aspirin", "Zinc", "Niacin", "Fish oil"}, Texts(m.lvMedications))
-                   Assert.Equal({"Niacin", "Cholesterol", "RxP", "500 mg", "Night", "Bath", "flush"}, m.lvMedications.Items(2).SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(s) s.Text).ToArray())
+                   Assert.Equal({"Cholesterol", "RxP", "500 mg", "Night", "Bath", "flush"}, Values(m.lvMedications.Items(2)))
                    SelectRows(m.lvMedications, 0, 2)
                    m.btnDelMed.PerformClick()
                    Assert.Equal({"Zinc", "Fish oil"}, Texts(m.lvMedications))
@@ -144,7 +149,7 @@ Public Class ListTests
                    Sort(m, m.lvVitals)
                    Assert.Equal({"250", "120"}, Texts(m.lvVitals, 1))
                    Drop(m.lvVitals, Csv("vitals", "Date,Time,Sys,Dia,Pulse,Temp,Resp,BS,Comment", "2024-03-01,08:30 AM,118,76,,99.1,,95,after walk"))
-                   Assert.Equal({"118", "76", "", "99.1", "", "95", "after walk"}, m.lvVitals.Items(2).SubItems.Cast(Of ListViewItem.ListViewSubItem).Skip(1).Select(Function(s) s.Text).ToArray())
+                   Assert.Equal({"118", "76", "", "99.1", "", "95", "after walk"}, Values(m.lvVitals.Items(2)))
                    Assert.Equal(New Date(2024, 3, 1, 8, 30, 0), m.VitalsList(2).VitalsDateTime)
                    Assert.Equal(-1, m.VitalsList(2).Pulse)
                    SelectRows(m.lvVitals, 0, 1)
@@ -183,7 +188,7 @@ Public Class ListTests
                    m.btnBMIAdd.PerformClick()
                    Assert.Equal("70|24.4|Ideal Weight", labels)
                    m.btnBMIAdd.PerformClick()
-                   Assert.Equal({"170", "70", "24.39", "Ideal Weight"}, m.lvBMI.Items(0).SubItems.Cast(Of ListViewItem.ListViewSubItem).Skip(1).Take(4).Select(Function(i) i.Text).ToArray())
+                   Assert.Equal({"170", "70", "24.39", "Ideal Weight"}, Values(m.lvBMI.Items(0)).Take(4))
                    Assert.Equal("Underweight", m.lvBMI.Items(1).SubItems(4).Text)
                    SelectRows(m.lvBMI, 0)
                    m.btnBMIEdit.PerformClick()
@@ -193,8 +198,8 @@ Public Class ListTests
                    Assert.Equal({"140", "250"}, Texts(m.lvBMI, 1))
                    m.cmbGender.Text = "Female"
                    Drop(m.lvBMI, Csv("bmi", "Date,Time,Weight,Feet,Inches,Comment", "2024-03-01,07:00 AM,190,5,10,morning", "2024-03-02,07:00 AM,,6,,no weight"))
-                   Assert.Equal({"190", "70", "27.26", "Marginally Overweight", "morning"}, m.lvBMI.Items(2).SubItems.Cast(Of ListViewItem.ListViewSubItem).Skip(1).Select(Function(i) i.Text).ToArray())
-                   Assert.Equal({"", "72", "", "", "no weight"}, m.lvBMI.Items(3).SubItems.Cast(Of ListViewItem.ListViewSubItem).Skip(1).Select(Function(i) i.Text).ToArray())
+                   Assert.Equal({"190", "70", "27.26", "Marginally Overweight", "morning"}, Values(m.lvBMI.Items(2)))
+                   Assert.Equal({"", "72", "", "", "no weight"}, Values(m.lvBMI.Items(3)))
                    SelectRows(m.lvBMI, 0, 3)
                    m.btnBMIDelete.PerformClick()
                    Assert.Equal({"250", "190"}, Texts(m.lvBMI, 1))

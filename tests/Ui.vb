@@ -47,10 +47,12 @@ Public Class Ui
 
     Public Shared Function Field(Of T)(owner As Object, name As String) As T
         Dim ty = owner.GetType()
-        Do Until ty.GetField(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance) IsNot Nothing
+        Dim found = ty.GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance)
+        Do While found Is Nothing
             ty = ty.BaseType
+            found = ty.GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance)
         Loop
-        Return CType(ty.GetField(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(owner), T)
+        Return CType(found.GetValue(owner), T)
     End Function
 
     ''' <summary>Raises a protected On... event method of a control, as the window system would.</summary>
