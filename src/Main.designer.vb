@@ -761,6 +761,7 @@ Partial Class Main
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(2, 15)
         Me.Label9.TabIndex = 9
+        Me.Label9.UseCompatibleTextRendering = True
         '
         'lblAge
         '
