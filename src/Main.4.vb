@@ -285,7 +285,7 @@ Partial Public Class Main
         OutStr.Append("Calc BMI: " & BMIRec.BMI.ToString & Environment.NewLine)
         ' The class depends on the gender chosen in cmbGender and is worked out on each call, not
         ' stored in the record.
-        OutStr.Append("Calc BMI Class: " & BMIRec.BMIResult(cmbGender.Text).ToString & Environment.NewLine)
+        OutStr.Append("Calc BMI Class: " & BMIRec.BMIResult(cmbGender.Text) & Environment.NewLine)
 
         Console.WriteLine(OutStr)
     End Sub

@@ -161,6 +161,23 @@ Public Class ListTests
     End Sub
 
     <Fact>
+    Public Sub BmiReadingWithNoGenderIsAddedWithoutAClass()
+        Ui.Run(Sub()
+                   Dim m = Shown()
+                   m.TabCtrl.SelectedTab = m.TabBMI
+                   Dim answers As New Ui(Sub(f)
+                                             Dim d = DirectCast(f, DialogBMIForm)
+                                             d.txtBMIWeight.Text = "180"
+                                             d.txtBMIHeightFeet.Text = "5"
+                                             d.txtBMIHeightInches.Text = "10"
+                                             d.OK_Button.PerformClick()
+                                         End Sub)
+                   m.btnBMIAdd.PerformClick()
+                   Assert.Equal({"180", "70", "25.82", ""}, Values(m.lvBMI.Items(0)).Take(4))
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub BmiAddEditDeleteSortAndImportShowHeightBmiAndClass()
         Ui.Run(Sub()
                    Dim m = Shown()
