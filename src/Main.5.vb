@@ -222,9 +222,7 @@ Partial Public Class Main
                         , "<table>", Environment.NewLine _
                         , "<tr><th><em>Drug & Other Allergies</em></th></tr>" _
                           , Environment.NewLine))
-                ' Only CR is replaced. In CRLF text the LF stays after the br and renders as plain
-                ' whitespace.
-                sbAllergies.Append("<tr><td>" & Replace(.MyAllergies, vbCr, "<br>") & "</td></tr>" & Environment.NewLine)
+                sbAllergies.Append("<tr><td>" & Replace(Replace(.MyAllergies, vbCrLf, vbLf), vbLf, "<br>") & "</td></tr>" & Environment.NewLine)
                 sbAllergies.Append("</table>" & Environment.NewLine)
             End If
 
@@ -234,10 +232,10 @@ Partial Public Class Main
                             , "<table>", Environment.NewLine _
                             , "<tr><th>My General Condition</th><th>My Diet</th>" _
                                 & "<th>My Surgeries</th><th>My Family History</th></tr>", Environment.NewLine _
-                            , "<tr><td>", Replace(.MyGenCond, vbCrLf, "<br>") _
-                            , "</td><td>", Replace(.MyDietDesc, vbCrLf, "<br>") _
-                            , "</td><td>", Replace(.MySurgeries, vbCrLf, "<br>") _
-                            , "</td><td>", Replace(.MyFamHist, vbCr, "<br>"), "</td><tr>", Environment.NewLine _
+                            , "<tr><td>", Replace(Replace(.MyGenCond, vbCrLf, vbLf), vbLf, "<br>") _
+                            , "</td><td>", Replace(Replace(.MyDietDesc, vbCrLf, vbLf), vbLf, "<br>") _
+                            , "</td><td>", Replace(Replace(.MySurgeries, vbCrLf, vbLf), vbLf, "<br>") _
+                            , "</td><td>", Replace(Replace(.MyFamHist, vbCrLf, vbLf), vbLf, "<br>"), "</td><tr>", Environment.NewLine _
                             , "</table>", Environment.NewLine) _
                                                   , 1024)
 

@@ -37,14 +37,18 @@ Public Class PrintTests
     Public Sub PrintToBrowserWritesEverySectionAndOpensThePage()
         Dim log = Browser("browser1")
         Ui.Run(Sub()
-                   Dim page = Printed(Filled())
+                   Dim m = Filled()
+                   Box(m, "txtAllergies").Lines = {"Penicillin - rash", "Peanuts - swelling"}
+                   Box(m, "txtDiet").Lines = {"Low salt", "No sugar"}
+                   Dim page = Printed(m)
                    For Each part In {"<link href=""style/mysnapshot.css""", "<img src=""MyPicId.jpg""", "<p>FirstName value MiddleName value LastName value</p>",
                                      "<h2>Current Medications</h2>", "<td>Aspirin</td>", "<h2>Allergies</h2>", "<h2>Latest Body Mass Information</h2>",
                                      "<td>24.4</td><td>Ideal Weight</td>", "<h2>Patient Health History</h2>", "<td>GC value</td>",
                                      "<h2>Labs, Vaccines, Scans and Other</h2>", "<td>Blood count</td>", "<h2>Latest Statistics Taken</h2>",
                                      "<td>120 / 80</td>", "<td>98.6 F</td>", "Emer1 value,&nbsp;Emer1Relate value", "<td>Phy3Type value</td>",
                                      "<td colspan=""2"">Hospital value</td>", "<td>HealthInsGrp value</td>", "<td>Medicaid value</td>", "Signature of Patient",
-                                     "<h2>Pellania Inc.</h2>", "<img src=""image/PellaniaLogo368x237.png"""}
+                                     "<h2>Pellania Inc.</h2>", "<img src=""image/PellaniaLogo368x237.png""",
+                                     "<td>Penicillin - rash<br>Peanuts - swelling</td>", "<td>Low salt<br>No sugar</td>"}
                        Assert.Contains(part, page)
                    Next
                    Assert.DoesNotContain("class=""warning""", page)
