@@ -187,9 +187,9 @@ Public Class DialogBMIForm
                 locBMI = -1
             End If
 
-            ' Non-numeric text leaves locBMI at 0, so Case 0 handles both "0" and unreadable input
-            ' by keeping focus here and emptying the box.
-            If IsNumeric(.Text) = True Then
+            ' Non-numeric text, or a number too large for an Integer, leaves locBMI at 0, so Case 0
+            ' handles both "0" and unreadable input by keeping focus here and emptying the box.
+            If IsNumeric(.Text) = True AndAlso Math.Abs(CDbl(.Text)) < Integer.MaxValue Then
                 locBMI = .Text
             End If
 
@@ -227,7 +227,7 @@ Public Class DialogBMIForm
                 locBMI = -1
             End If
 
-            If IsNumeric(.Text) = True Then
+            If IsNumeric(.Text) = True AndAlso Math.Abs(CDbl(.Text)) < Integer.MaxValue Then
                 locBMI = .Text
             End If
 
@@ -264,7 +264,7 @@ Public Class DialogBMIForm
                 locBMI = -1
             End If
 
-            If IsNumeric(.Text) = True Then
+            If IsNumeric(.Text) = True AndAlso Math.Abs(CDbl(.Text)) < Integer.MaxValue Then
                 locBMI = .Text
             End If
 

@@ -104,8 +104,8 @@ Public Class DialogVitalsForm
     End Sub
 
     ''' <summary>
-    ''' iTmp is -1 for empty text and the parsed value for numeric text. Any other text leaves it at
-    ''' 0, so non-numeric input is rejected as zero.
+    ''' iTmp is -1 for empty text and the parsed value for numeric text. Any other text, or a number
+    ''' beyond the Integer range, leaves it at 0, so such input is rejected as zero.
     ''' </summary>
     Private Sub txtVitSystolic_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtVitSystolic.Validating
         Dim iTmp As Integer = 0
@@ -118,7 +118,7 @@ Public Class DialogVitalsForm
                 iTmp = -1
             End If
 
-            If IsNumeric(.Text) Then
+            If IsNumeric(.Text) AndAlso Math.Abs(CDbl(.Text)) < Integer.MaxValue Then
                 ' CInt rounds decimals to the nearest even integer, so "0.4" becomes 0 and is
                 ' rejected, and "120.5" becomes 120.
                 iTmp = CInt(.Text)
@@ -162,7 +162,7 @@ Public Class DialogVitalsForm
                 iTmp = -1
             End If
 
-            If IsNumeric(.Text) Then
+            If IsNumeric(.Text) AndAlso Math.Abs(CDbl(.Text)) < Integer.MaxValue Then
                 iTmp = CInt(.Text)
             End If
 
@@ -200,7 +200,7 @@ Public Class DialogVitalsForm
                 iTmp = -1
             End If
 
-            If IsNumeric(.Text) Then
+            If IsNumeric(.Text) AndAlso Math.Abs(CDbl(.Text)) < Integer.MaxValue Then
                 iTmp = CInt(.Text)
             End If
 
@@ -276,7 +276,7 @@ Public Class DialogVitalsForm
                 iTmp = -1
             End If
 
-            If IsNumeric(.Text) Then
+            If IsNumeric(.Text) AndAlso Math.Abs(CDbl(.Text)) < Integer.MaxValue Then
                 iTmp = CInt(.Text)
             End If
 
@@ -311,7 +311,7 @@ Public Class DialogVitalsForm
                 iTmp = -1
             End If
 
-            If IsNumeric(.Text) Then
+            If IsNumeric(.Text) AndAlso Math.Abs(CDbl(.Text)) < Integer.MaxValue Then
                 iTmp = CInt(.Text)
             End If
         End With

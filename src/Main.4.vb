@@ -105,7 +105,7 @@ Partial Public Class Main
 
                                 ' The time is checked inside the date case because fnFormDateTime
                                 ' needs both parts at once. Case 1 therefore does nothing.
-                                If Len(currentRecord(1)) = 0 Then
+                                If currentRecord.Count < 2 OrElse Len(currentRecord(1)) = 0 Then
                                     If fnSkipOrContinue("Record #" & rec_count & " is missing the time field.") <> Windows.Forms.DialogResult.OK Then Exit Sub
                                     isRecordBad = True
                                     Exit For
@@ -587,7 +587,7 @@ Partial Public Class Main
                                 End If
 
                                 'Time Field
-                                If Len(currentRecord(1)) = 0 Then
+                                If currentRecord.Count < 2 OrElse Len(currentRecord(1)) = 0 Then
                                     If fnSkipOrContinue("Record #" & rec_count & " is missing the time field.") <> Windows.Forms.DialogResult.OK Then Exit Sub
                                     isRecordBad = True
                                     Exit For
@@ -607,18 +607,17 @@ Partial Public Class Main
                                 ' shrink the type description here.  Direct CSV entries 
                                 ' are NOT expected to exist in short-code form, only 
                                 ' long-form description form (ie "Lab" input from data
-                                ' entry form, "Lab-Routine" from a CSV file, etc)
+                                ' entry form, "Lab - A Test, e.g. Blood Test" from a CSV file, etc)
 
-                                If fnProcTypeExpand(currentRecord(2).ToString).Substring(0, 3) = "Unk" Then
-                                    ' The type is rejected when fnProcTypeExpand's result starts
-                                    ' with "Unk".
+                                If fnProcTypeShrink(currentRecord(2).ToString) = Nothing Then
+                                    ' The type is rejected when its first word is no ProcTypes key.
                                     If fnSkipOrContinue("Record #" & rec_count & " is an unknown type (e.g. Lab, Scan, Procedure, Vaccine, Other).") <> Windows.Forms.DialogResult.OK Then Exit Sub
                                     isRecordBad = True
                                     Exit For
                                 Else
-                                    ' The type text is stored as read from the file. Entries from
-                                    ' the dialog are stored through fnProcTypeShrink instead.
-                                    .LabsType = currentRecord(2).ToString()
+                                    ' The type is stored in its short form, like entries from the
+                                    ' dialog.
+                                    .LabsType = fnProcTypeShrink(currentRecord(2).ToString)
                                 End If
 
                             Case 3 'Labs Description (Empty check)

@@ -49,7 +49,7 @@ Partial Public Class Main
                                                             , """http://www.w3.org/TR/html4/strict.dtd"">", Environment.NewLine _
                                                             , "<html>", Environment.NewLine _
                                                             , "<head>", Environment.NewLine _
-                                                            , "<meta http-equiv=""Content-Type"" content=""text/html;charset=iso-8859-1"" >", Environment.NewLine _
+                                                            , "<meta http-equiv=""Content-Type"" content=""text/html;charset=utf-8"" >", Environment.NewLine _
                                                             , "<title>", strTitle, "</title>", Environment.NewLine _
                                                             , "<link href=""", HTMLOutCSS, """ rel=""stylesheet"" type=""text/css"">", Environment.NewLine _
                                                             , "</head>", Environment.NewLine) _
@@ -292,7 +292,7 @@ Partial Public Class Main
             ' An empty builder compares equal to vbNullString, so this fires only when neither
             ' contact was written.
             If sbEmerCont.ToString = vbNullString Then
-                sbEmerCont.Append("<tr><td colspan=""3 ""class=""warning"">No Emergency Contact Information Supplied!" _
+                sbEmerCont.Append("<tr><td colspan=""3 ""class=""warning"">No Emergency Contact Information Supplied!</td></tr>" _
                                   & Environment.NewLine)
             End If
             sbContacts.Append("<div class=""halftable"">" & Environment.NewLine)
@@ -483,11 +483,14 @@ Partial Public Class Main
     End Function
 
     ''' <summary>
-    ''' Reads back bytes in an image format GDI+ accepts, such as those from CvtBMtoByteA.
+    ''' Reads back bytes in an image format GDI+ accepts, such as those from CvtBMtoByteA. The
+    ''' bitmap returned is a copy, so it doesn't need the stream, which is closed here.
     ''' </summary>
     Public Function CvtByteAtoBM(ByVal ByteA() As Byte) As Bitmap
         Using ms As New MemoryStream(ByteA)
-            Return New Bitmap(ms)
+            Using bm As New Bitmap(ms)
+                Return New Bitmap(bm)
+            End Using
         End Using
     End Function
 

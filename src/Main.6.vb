@@ -27,7 +27,7 @@ Partial Public Class Main
     'Form the proper date from inputs date and time
     '********************************************************************************************************************
     Public Function fnFormDateTime(ByVal InDate As Date, ByRef InTime As Date) As Date
-        Dim sDateTime As String = InDate.ToString("dd-MMM-yyyy") + " " + InTime.ToString("hh:mm tt")
+        Dim sDateTime As String = InDate.ToString("dd-MMM-yyyy") + " " + InTime.ToString("HH:mm")
         Dim datDateTime As Date
         datDateTime = CDate(sDateTime)
         Return datDateTime
@@ -101,6 +101,7 @@ Partial Public Class Main
             Using fs As New FileStream(strf, FileMode.Open, FileAccess.Read)
                 Using cs As New CryptoStream(fs, des.CreateDecryptor(SKeyA, SIVA), CryptoStreamMode.Read)
                     Dim f As BinaryFormatter = New BinaryFormatter()
+                    f.Binder = New HealthRecordBinder()
                     HR = CType(f.Deserialize(cs), List(Of HealthRecord))
                 End Using
             End Using
@@ -126,6 +127,7 @@ Partial Public Class Main
         End Try
 
         Dim bf As New BinaryFormatter
+        bf.Binder = New HealthRecordBinder()
         Try
             HR = CType(bf.Deserialize(f), List(Of HealthRecord))
         Catch

@@ -952,7 +952,7 @@ Partial Class Main
         'OpenFileDialog1
         '
         Me.OpenFileDialog1.Filter = "Image Files |*.jpg;*.gif;*.png;*.tif"
-        Me.OpenFileDialog1.InitialDirectory = "%HOMEPATH%/"
+        Me.OpenFileDialog1.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.UserProfile)
         '
         'MainMenu
         '

@@ -520,7 +520,7 @@ Partial Public Class Main
             End If
 
             ' The photo is written as base64 text of the JPEG bytes held in PhotoId.
-            VCardText.Append("PHOTO;TYPE=JPEG:ENCODING=BASE64:" & _
+            VCardText.Append("PHOTO;TYPE=JPEG;ENCODING=BASE64:" & _
                              Environment.NewLine)
             VCardText.Append(CvtByteAtoBase64(.PhotoId))
             VCardText.Append(String.Empty & Environment.NewLine)

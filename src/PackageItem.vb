@@ -41,7 +41,7 @@ Public Class PackageItem
         Dim lsFormat As String = "json"
         Dim lsUserID As String = "YOUR_USER_ID"  ' note that user (id) could be passed as parm to this function as well
         ' The product name is sent wrapped in double quotes.
-        Dim lsProdParm As String = Chr(34) & ProdName & Chr(34)
+        Dim lsProdParm As String = Chr(34) & Uri.EscapeDataString(ProdName) & Chr(34)
         Dim lsRqUrl As String = lsServer & "?user=" & lsUserID & "&format=" & lsFormat & "&prod=" & lsProdParm
         ' call the webserver and retrieve info
         Dim lsContents As String = Nothing
@@ -83,10 +83,15 @@ Public Class PackageItem
         Dim jser As JavaScriptSerializer = New JavaScriptSerializer()
         Dim pkgs As List(Of PackageItem) = New List(Of PackageItem)()
         ' response goes into pkgs
-        pkgs = jser.Deserialize(Of List(Of PackageItem))(lsContents)
+        Try
+            pkgs = jser.Deserialize(Of List(Of PackageItem))(lsContents)
 
-        ' Only the first package in the list is used.
-        lsResponse(1) = pkgs(0).Version
+            ' Only the first package in the list is used.
+            lsResponse(1) = pkgs(0).Version
+        Catch e As Exception
+            ' A body that is no list of packages fails like any other error.
+            Return New String() {"False", Nothing, "0", "Regular Exception", e.Message, Nothing}
+        End Try
         ' Booleans become "True" or "False" here; fnTestResult compares against those strings.
         lsResponse(2) = (lsResponse(1) <> "No Version Found")
         ' A missing or empty ChkVer always yields "False", which reports a newer version.

@@ -131,6 +131,10 @@ Public Class ListTests
                              End Function
                    Dim edit = Sub(f As Form)
                                   Dim d = DirectCast(f, DialogVitalsForm)
+                                  d.txtVitSystolic.Text = "99999999999"
+                                  Ui.Raise(d.txtVitSystolic, "OnValidating", New ComponentModel.CancelEventArgs())
+                                  warning = d.txtVitSystolic.Text & "|" & d.ErrProviderVitals.GetError(d.txtVitSystolic)
+                                  d.txtVitSystolic.Text = "120"
                                   d.txtVitPulse.Text = "72"
                                   d.OK_Button.PerformClick()
                               End Sub
@@ -144,6 +148,7 @@ Public Class ListTests
                    Assert.Equal("", m.lvVitals.Items(0).SubItems(3).Text)
                    SelectRows(m.lvVitals, 0)
                    m.btnVitEdit.PerformClick()
+                   Assert.Equal("|Only Numerics greater than zero are allowed, please try again.", warning)
                    Assert.Equal("72", m.lvVitals.Items(0).SubItems(3).Text)
                    Assert.Equal(72, m.VitalsList(0).Pulse)
                    Sort(m, m.lvVitals)
@@ -167,6 +172,9 @@ Public Class ListTests
                    m.TabCtrl.SelectedTab = m.TabBMI
                    Dim answers As New Ui(Sub(f)
                                              Dim d = DirectCast(f, DialogBMIForm)
+                                             d.txtBMIWeight.Text = "99999999999"
+                                             Ui.Raise(d.txtBMIWeight, "OnValidating", New ComponentModel.CancelEventArgs())
+                                             Assert.Equal("", d.txtBMIWeight.Text)
                                              d.txtBMIWeight.Text = "180"
                                              d.txtBMIHeightFeet.Text = "5"
                                              d.txtBMIHeightInches.Text = "10"
@@ -214,7 +222,7 @@ Public Class ListTests
                    Sort(m, m.lvBMI)
                    Assert.Equal({"140", "250"}, Texts(m.lvBMI, 1))
                    m.cmbGender.Text = "Female"
-                   Drop(m.lvBMI, Csv("bmi", "Date,Time,Weight,Feet,Inches,Comment", "2024-03-01,07:00 AM,190,5,10,morning", "2024-03-02,07:00 AM,,6,,no weight"))
+                   Drop(m.lvBMI, Csv("bmi", "Date,Time,Weight,Feet,Inches,Comment", "2024-03-01,07:00 AM,190,5,10,morning", "2024-03-02,07:00 AM,,6,,no weight", "2024-03-05"))
                    Assert.Equal({"190", "70", "27.26", "Marginally Overweight", "morning"}, Values(m.lvBMI.Items(2)))
                    Assert.Equal({"", "72", "", "", "no weight"}, Values(m.lvBMI.Items(3)))
                    SelectRows(m.lvBMI, 0, 3)
@@ -264,7 +272,7 @@ Public Class ListTests
                    Sort(m, m.lvLabs)
                    Assert.Equal({"Flu shot", "Chest X-Ray"}, Texts(m.lvLabs, 2))
                    Drop(m.lvLabs, Csv("labs", "Date,Time,Type,Description,Comment", "2024-03-01,09:00 AM,Lab,Blood count,fasting",
-                                      "2024-03-02,09:00 AM,Lab-Routine,Lipids", "2024-03-03,09:00 AM,Other,,blank", "2024-03-04,09:00 AM,Procedure,Colonoscopy"))
+                                      "2024-03-02,09:00 AM,Lab-Routine,Lipids", "2024-03-03,09:00 AM,Other,,blank", "2024-03-04,09:00 AM,Procedure,Colonoscopy", "2024-03-05"))
                    Assert.Equal({"Blood count", "Colonoscopy"}, Texts(m.lvLabs, 2).Skip(2).ToArray())
                    SelectRows(m.lvLabs, 1, 2)
                    m.btnLabsDelete.PerformClick()
@@ -272,6 +280,7 @@ Public Class ListTests
                    answers.Done()
                    Assert.StartsWith("Record #2 is an unknown type", answers.Texts(4))
                    Assert.StartsWith("Record #3 is blank, a Description needs to be present.", answers.Texts(5))
+                   Assert.StartsWith("Record #5 is missing the time field.", answers.Texts(7))
                End Sub)
     End Sub
 End Class

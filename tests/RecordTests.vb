@@ -65,8 +65,27 @@ Public Class RecordTests
                    Assert.True(m.HasBeenRestored)
                    Assert.Equal("Ada", m.txtFirstName.Text)
                    Assert.Equal("Old", m.txtLastName.Text)
+                   Using f = File.Create(old)
+                       Call New BinaryFormatter().Serialize(f, New List(Of Probe) From {New Probe()})
+                   End Using
+                   answers = New Ui(Ui.Choose(m.OpenFileDialog2, old))
+                   m.OpenOtherSSToolStripMenuItem.PerformClick()
+                   answers.Done()
+                   Assert.StartsWith("This is not a My Health Snapshot formatted file", answers.Texts(1))
+                   Assert.False(Probe.Made)
                End Sub)
     End Sub
+
+    ''' <summary>A type of no health record, which tells whether a file read has made one.</summary>
+    <Serializable>
+    Public Class Probe
+        Implements Runtime.Serialization.IDeserializationCallback
+        Public Shared Made As Boolean
+
+        Public Sub OnDeserialization(sender As Object) Implements Runtime.Serialization.IDeserializationCallback.OnDeserialization
+            Made = True
+        End Sub
+    End Class
 
     <Fact>
     Public Sub OpenWithoutAFileSaysNotFoundAndKeepsTheForm()
@@ -125,7 +144,7 @@ Public Class RecordTests
                    For Each line In {"N:Doe;FirstName value;MiddleName value", "FN:FirstName value MiddleName value Doe",
                                      "TEL;HOME;VOICE:HomeTel value", "TEL;CELL;VOICE:Cell value",
                                      "ADR;WORK;PREF:;;StreetAddr value;City value;State value;Zip value",
-                                     "BDAY:19600517", "EMAIL;PREF;INTERNET:Email value", "PHOTO;TYPE=JPEG:ENCODING=BASE64:"}
+                                     "BDAY:19600517", "EMAIL;PREF;INTERNET:Email value", "PHOTO;TYPE=JPEG;ENCODING=BASE64:"}
                        Assert.Contains(line & vbCrLf, text.Replace(vbLf, vbCrLf).Replace(vbCr & vbCrLf, vbCrLf))
                    Next
                    Assert.Contains(m.CvtByteAtoBase64(m.HR(0).PhotoId), text)

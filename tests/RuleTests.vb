@@ -31,6 +31,8 @@ Public Class RuleTests
         Ui.Run(Sub()
                    Dim m = Shown()
                    Assert.Equal(New Date(2024, 3, 1, 14, 5, 0), m.fnFormDateTime(New Date(2024, 3, 1, 23, 59, 0), New Date(1999, 9, 9, 14, 5, 33)))
+                   Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("xh-ZA") ' no AM/PM designators
+                   Assert.Equal(New Date(2024, 3, 1, 14, 5, 0), m.fnFormDateTime(New Date(2024, 3, 1), New Date(1999, 9, 9, 14, 5, 0)))
                    Assert.Equal("RxP - Prescription Brand Name", m.fnDrugTypeExpand("RxP"))
                    Assert.Equal("Unknown Drug Type: rxp", m.fnDrugTypeExpand("rxp"))
                    Assert.Equal("Scan", m.fnProcTypeShrink("Scan - An X-Ray, MRI, CAT, DXA, etc."))

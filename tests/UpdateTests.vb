@@ -46,6 +46,21 @@ Public Class UpdateTests
         Assert.Equal({"False", Nothing, "2", "WebException - NonProtocol Error"}, unreachable.Take(4))
         Assert.StartsWith("An Error Occurred, please contact Pellania with this information:" & vbCrLf & "Status: 2" & vbCrLf &
                           "Type: WebException - NonProtocol Error" & vbCrLf & " More: (most likely", PackageItem.fnTestResult(unreachable))
+        listener = New TcpListener(IPAddress.Loopback, 0)
+        listener.Start()
+        WebRequest.DefaultWebProxy = New WebProxy("127.0.0.1", DirectCast(listener.LocalEndpoint, IPEndPoint).Port)
+        Call New Thread(Sub()
+                            Using client = listener.AcceptTcpClient(), stream = client.GetStream()
+                                Dim reader As New StreamReader(stream)
+                                Do While reader.ReadLine() <> ""
+                                Loop
+                                Dim page = Text.Encoding.ASCII.GetBytes("HTTP/1.1 200 OK" & vbCrLf & "Content-Length: 2" & vbCrLf & "Connection: close" & vbCrLf & vbCrLf & "[]")
+                                stream.Write(page, 0, page.Length)
+                            End Using
+                        End Sub) With {.IsBackground = True}.Start()
+        Dim empty = PackageItem.fnPellaniaCheckVersion("My Health Snapshot", "3.3.0.0")
+        listener.Stop()
+        Assert.Equal({"False", Nothing, "0", "Regular Exception"}, empty.Take(4))
     End Sub
 
     <Fact>
