@@ -228,7 +228,7 @@ Partial Public Class Main
         End If
     End Sub
 
-    Private Sub PrintToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles FilePrintMenuItem.Click
+    Private Sub FilePrintMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles FilePrintMenuItem.Click
         PrintIt()
     End Sub
 
@@ -313,7 +313,7 @@ Partial Public Class Main
 #End Region
 #Region "Form Load specifics"
 
-    Private Sub DateTimePicker1_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DateTimePicDoB.ValueChanged
+    Private Sub DateTimePicDoB_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DateTimePicDoB.ValueChanged
         'We will calculate age whenever the value is changed and we will do so by comparing with now
         Dim dtDoB As Date = DateTimePicDoB.Value
         Dim dtNow As Date = Now
@@ -326,7 +326,7 @@ Partial Public Class Main
         Label9.Text = age
     End Sub
 
-    Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbGender.Leave
+    Private Sub cmbGender_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbGender.Leave
         'Test that it is Male or Female, otherwise clear it
 
         Dim gstr As String = cmbGender.Text.ToUpper

@@ -3,7 +3,7 @@ Option Explicit On
 'Branding the splash screen with version info
 Partial Class PellaNiaSplashScreen
 
-    Private Sub SplashScreen1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub PellaNiaSplashScreen_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'Set the title of the application. 
         'The AssemblyInfo for this project does not have a title defined
         'so Application Info Title defaults to EXE name. 
