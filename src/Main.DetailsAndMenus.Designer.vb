@@ -3,7 +3,7 @@ Partial Class Main
 
     Friend WithEvents GrpMyPersonalInfo As System.Windows.Forms.GroupBox
     Friend WithEvents lblLastName As System.Windows.Forms.Label
-    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents lblAppTitle As System.Windows.Forms.Label
     Friend WithEvents lblMyPic As System.Windows.Forms.Label
     Friend WithEvents imgMyPic As System.Windows.Forms.PictureBox
     Friend WithEvents txtLastName As System.Windows.Forms.TextBox
@@ -12,10 +12,10 @@ Partial Class Main
     Friend WithEvents txtFirstName As System.Windows.Forms.TextBox
     Friend WithEvents lblStreet As System.Windows.Forms.Label
     Friend WithEvents lblFirstName As System.Windows.Forms.Label
-    Friend WithEvents Label6 As System.Windows.Forms.Label
-    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents lblDoB As System.Windows.Forms.Label
+    Friend WithEvents OpenPicFileDialog As System.Windows.Forms.OpenFileDialog
     Friend WithEvents lblLogIt As System.Windows.Forms.Label
-    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents lblAgeYears As System.Windows.Forms.Label
     Friend WithEvents lblAge As System.Windows.Forms.Label
     Friend WithEvents FileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents LoadToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
@@ -31,7 +31,7 @@ Partial Class Main
     Friend WithEvents txtHealthIns As System.Windows.Forms.TextBox
     Friend WithEvents lblHealthInsCo As System.Windows.Forms.Label
     Friend WithEvents txtHealthInsCo As System.Windows.Forms.TextBox
-    Friend WithEvents lblHeathInsGrp As System.Windows.Forms.Label
+    Friend WithEvents lblHealthInsGrp As System.Windows.Forms.Label
     Friend WithEvents txtHealthInsGrp As System.Windows.Forms.TextBox
     Friend WithEvents lblHealthInsTel As System.Windows.Forms.Label
     Friend WithEvents txtHealthInsTel As System.Windows.Forms.TextBox
@@ -72,7 +72,7 @@ Partial Class Main
     Friend WithEvents FileMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents FileOpenMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents FilePrintMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents FileSabeMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FileSaveMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents FileExitMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents txtMiddleName As System.Windows.Forms.TextBox
     Friend WithEvents lblMiddleName As System.Windows.Forms.Label
@@ -87,10 +87,10 @@ Partial Class Main
     Friend WithEvents lblCell As System.Windows.Forms.Label
     Friend WithEvents lblHomeTel As System.Windows.Forms.Label
     Friend WithEvents SaveFileDialog1 As System.Windows.Forms.SaveFileDialog
-    Friend WithEvents OpenFileDialog2 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents OpenRecordFileDialog As System.Windows.Forms.OpenFileDialog
     Friend WithEvents txtEmail As System.Windows.Forms.TextBox
     Friend WithEvents lblEmail As System.Windows.Forms.Label
-    Friend WithEvents Label48 As System.Windows.Forms.Label
+    Friend WithEvents lblGender As System.Windows.Forms.Label
     Friend WithEvents cmbGender As System.Windows.Forms.ComboBox
     Friend WithEvents OpenMySSToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents OpenOtherSSToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem

@@ -162,9 +162,9 @@ Partial Public Class Main
                     End If
                     Exit Select
                 Case Keys.L 'Ctrl-L means load a file from anywhere
-                    OpenFileDialog2.InitialDirectory = Application.StartupPath
-                    If OpenFileDialog2.ShowDialog() = Windows.Forms.DialogResult.OK Then
-                        HRFile = OpenFileDialog2.FileName
+                    OpenRecordFileDialog.InitialDirectory = Application.StartupPath
+                    If OpenRecordFileDialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                        HRFile = OpenRecordFileDialog.FileName
                         OpenMySSToolStripMenuItem.PerformClick()
                     End If
                     Exit Select
@@ -221,9 +221,9 @@ Partial Public Class Main
     End Sub
 
     Private Sub OpenOtherSSToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenOtherSSToolStripMenuItem.Click
-        OpenFileDialog2.InitialDirectory = Application.StartupPath
-        If OpenFileDialog2.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            HRFile = OpenFileDialog2.FileName
+        OpenRecordFileDialog.InitialDirectory = Application.StartupPath
+        If OpenRecordFileDialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            HRFile = OpenRecordFileDialog.FileName
             OpenMySSToolStripMenuItem.PerformClick()
         End If
     End Sub
@@ -300,8 +300,8 @@ Partial Public Class Main
         Dim bmin As Bitmap
         Dim bmout As Bitmap
 
-        If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            fin = OpenFileDialog1.FileName
+        If OpenPicFileDialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            fin = OpenPicFileDialog.FileName
             bmin = New Bitmap(fin)
             bmout = New Bitmap(bmin) 'Assign to a new bitmap
             bmin.Dispose() 'dispose of original copy, and any locks on file
@@ -323,7 +323,7 @@ Partial Public Class Main
             age = age - 1
         End If
 
-        Label9.Text = age
+        lblAgeYears.Text = age
     End Sub
 
     Private Sub cmbGender_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbGender.Leave

@@ -9,7 +9,7 @@ Partial Class Main
         Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Main))
         Me.GrpMyPersonalInfo = New System.Windows.Forms.GroupBox()
-        Me.Label48 = New System.Windows.Forms.Label()
+        Me.lblGender = New System.Windows.Forms.Label()
         Me.cmbGender = New System.Windows.Forms.ComboBox()
         Me.txtEmail = New System.Windows.Forms.TextBox()
         Me.txtCell = New System.Windows.Forms.TextBox()
@@ -53,7 +53,7 @@ Partial Class Main
         Me.txtEmer1Tel = New System.Windows.Forms.TextBox()
         Me.txtEmer1 = New System.Windows.Forms.TextBox()
         Me.lblHealthIns = New System.Windows.Forms.Label()
-        Me.lblHeathInsGrp = New System.Windows.Forms.Label()
+        Me.lblHealthInsGrp = New System.Windows.Forms.Label()
         Me.lblHealthInsTel = New System.Windows.Forms.Label()
         Me.lblHealthInsCo = New System.Windows.Forms.Label()
         Me.lblMedicaid = New System.Windows.Forms.Label()
@@ -66,12 +66,12 @@ Partial Class Main
         Me.txtMedicaid = New System.Windows.Forms.TextBox()
         Me.txtSS = New System.Windows.Forms.TextBox()
         Me.txtMedicare = New System.Windows.Forms.TextBox()
-        Me.Label9 = New System.Windows.Forms.Label()
+        Me.lblAgeYears = New System.Windows.Forms.Label()
         Me.lblAge = New System.Windows.Forms.Label()
         Me.lblEmail = New System.Windows.Forms.Label()
         Me.lblCell = New System.Windows.Forms.Label()
         Me.lblHomeTel = New System.Windows.Forms.Label()
-        Me.Label6 = New System.Windows.Forms.Label()
+        Me.lblDoB = New System.Windows.Forms.Label()
         Me.lblMyPic = New System.Windows.Forms.Label()
         Me.imgMyPic = New System.Windows.Forms.PictureBox()
         Me.txtStreetAddr = New System.Windows.Forms.TextBox()
@@ -84,20 +84,20 @@ Partial Class Main
         Me.lblFirstName = New System.Windows.Forms.Label()
         Me.lblLastName = New System.Windows.Forms.Label()
         Me.lblLogIt = New System.Windows.Forms.Label()
-        Me.Label1 = New System.Windows.Forms.Label()
+        Me.lblAppTitle = New System.Windows.Forms.Label()
         Me.FileToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.LoadToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.PrintToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.SaveToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.QuitToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.OpenFileDialog1 = New System.Windows.Forms.OpenFileDialog()
+        Me.OpenPicFileDialog = New System.Windows.Forms.OpenFileDialog()
         Me.MainMenu = New System.Windows.Forms.MenuStrip()
         Me.FileMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.FileOpenMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.OpenMySSToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.OpenOtherSSToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.FilePrintMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.FileSabeMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.FileSaveMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.SaveMySSMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.SaveOtherSSMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.FileExitMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -109,7 +109,7 @@ Partial Class Main
         Me.HelpLicenseMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.HelpAboutMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.SaveFileDialog1 = New System.Windows.Forms.SaveFileDialog()
-        Me.OpenFileDialog2 = New System.Windows.Forms.OpenFileDialog()
+        Me.OpenRecordFileDialog = New System.Windows.Forms.OpenFileDialog()
         Me.TabCtrl = New System.Windows.Forms.TabControl()
         Me.TabMeds = New System.Windows.Forms.TabPage()
         Me.gbView = New System.Windows.Forms.GroupBox()
@@ -212,7 +212,7 @@ Partial Class Main
         '
         'GrpMyPersonalInfo
         '
-        Me.GrpMyPersonalInfo.Controls.Add(Me.Label48)
+        Me.GrpMyPersonalInfo.Controls.Add(Me.lblGender)
         Me.GrpMyPersonalInfo.Controls.Add(Me.cmbGender)
         Me.GrpMyPersonalInfo.Controls.Add(Me.txtEmail)
         Me.GrpMyPersonalInfo.Controls.Add(Me.txtCell)
@@ -256,7 +256,7 @@ Partial Class Main
         Me.GrpMyPersonalInfo.Controls.Add(Me.txtEmer1Tel)
         Me.GrpMyPersonalInfo.Controls.Add(Me.txtEmer1)
         Me.GrpMyPersonalInfo.Controls.Add(Me.lblHealthIns)
-        Me.GrpMyPersonalInfo.Controls.Add(Me.lblHeathInsGrp)
+        Me.GrpMyPersonalInfo.Controls.Add(Me.lblHealthInsGrp)
         Me.GrpMyPersonalInfo.Controls.Add(Me.lblHealthInsTel)
         Me.GrpMyPersonalInfo.Controls.Add(Me.lblHealthInsCo)
         Me.GrpMyPersonalInfo.Controls.Add(Me.lblMedicaid)
@@ -269,12 +269,12 @@ Partial Class Main
         Me.GrpMyPersonalInfo.Controls.Add(Me.txtMedicaid)
         Me.GrpMyPersonalInfo.Controls.Add(Me.txtSS)
         Me.GrpMyPersonalInfo.Controls.Add(Me.txtMedicare)
-        Me.GrpMyPersonalInfo.Controls.Add(Me.Label9)
+        Me.GrpMyPersonalInfo.Controls.Add(Me.lblAgeYears)
         Me.GrpMyPersonalInfo.Controls.Add(Me.lblAge)
         Me.GrpMyPersonalInfo.Controls.Add(Me.lblEmail)
         Me.GrpMyPersonalInfo.Controls.Add(Me.lblCell)
         Me.GrpMyPersonalInfo.Controls.Add(Me.lblHomeTel)
-        Me.GrpMyPersonalInfo.Controls.Add(Me.Label6)
+        Me.GrpMyPersonalInfo.Controls.Add(Me.lblDoB)
         Me.GrpMyPersonalInfo.Controls.Add(Me.lblMyPic)
         Me.GrpMyPersonalInfo.Controls.Add(Me.imgMyPic)
         Me.GrpMyPersonalInfo.Controls.Add(Me.txtStreetAddr)
@@ -294,14 +294,14 @@ Partial Class Main
         Me.GrpMyPersonalInfo.TabStop = False
         Me.GrpMyPersonalInfo.Text = "My Personal Information"
         '
-        'Label48
+        'lblGender
         '
-        Me.Label48.AutoSize = True
-        Me.Label48.Location = New System.Drawing.Point(342, 169)
-        Me.Label48.Name = "Label48"
-        Me.Label48.Size = New System.Drawing.Size(42, 13)
-        Me.Label48.TabIndex = 35
-        Me.Label48.Text = "Gender"
+        Me.lblGender.AutoSize = True
+        Me.lblGender.Location = New System.Drawing.Point(342, 169)
+        Me.lblGender.Name = "lblGender"
+        Me.lblGender.Size = New System.Drawing.Size(42, 13)
+        Me.lblGender.TabIndex = 35
+        Me.lblGender.Text = "Gender"
         '
         'cmbGender
         '
@@ -650,14 +650,14 @@ Partial Class Main
         Me.lblHealthIns.TabIndex = 11
         Me.lblHealthIns.Text = "Health Insurance ID"
         '
-        'lblHeathInsGrp
+        'lblHealthInsGrp
         '
-        Me.lblHeathInsGrp.AutoSize = True
-        Me.lblHeathInsGrp.Location = New System.Drawing.Point(621, 259)
-        Me.lblHeathInsGrp.Name = "lblHeathInsGrp"
-        Me.lblHeathInsGrp.Size = New System.Drawing.Size(134, 13)
-        Me.lblHeathInsGrp.TabIndex = 11
-        Me.lblHeathInsGrp.Text = "Health Insurance Group ID"
+        Me.lblHealthInsGrp.AutoSize = True
+        Me.lblHealthInsGrp.Location = New System.Drawing.Point(621, 259)
+        Me.lblHealthInsGrp.Name = "lblHealthInsGrp"
+        Me.lblHealthInsGrp.Size = New System.Drawing.Size(134, 13)
+        Me.lblHealthInsGrp.TabIndex = 11
+        Me.lblHealthInsGrp.Text = "Health Insurance Group ID"
         '
         'lblHealthInsTel
         '
@@ -753,15 +753,15 @@ Partial Class Main
         Me.txtMedicare.Size = New System.Drawing.Size(128, 20)
         Me.txtMedicare.TabIndex = 14
         '
-        'Label9
+        'lblAgeYears
         '
-        Me.Label9.AutoSize = True
-        Me.Label9.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Label9.Location = New System.Drawing.Point(274, 189)
-        Me.Label9.Name = "Label9"
-        Me.Label9.Size = New System.Drawing.Size(2, 15)
-        Me.Label9.TabIndex = 9
-        Me.Label9.UseCompatibleTextRendering = True
+        Me.lblAgeYears.AutoSize = True
+        Me.lblAgeYears.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.lblAgeYears.Location = New System.Drawing.Point(274, 189)
+        Me.lblAgeYears.Name = "lblAgeYears"
+        Me.lblAgeYears.Size = New System.Drawing.Size(2, 15)
+        Me.lblAgeYears.TabIndex = 9
+        Me.lblAgeYears.UseCompatibleTextRendering = True
         '
         'lblAge
         '
@@ -799,14 +799,14 @@ Partial Class Main
         Me.lblHomeTel.TabIndex = 6
         Me.lblHomeTel.Text = "Home Phone"
         '
-        'Label6
+        'lblDoB
         '
-        Me.Label6.AutoSize = True
-        Me.Label6.Location = New System.Drawing.Point(23, 169)
-        Me.Label6.Name = "Label6"
-        Me.Label6.Size = New System.Drawing.Size(66, 13)
-        Me.Label6.TabIndex = 6
-        Me.Label6.Text = "Date of Birth"
+        Me.lblDoB.AutoSize = True
+        Me.lblDoB.Location = New System.Drawing.Point(23, 169)
+        Me.lblDoB.Name = "lblDoB"
+        Me.lblDoB.Size = New System.Drawing.Size(66, 13)
+        Me.lblDoB.TabIndex = 6
+        Me.lblDoB.Text = "Date of Birth"
         '
         'lblMyPic
         '
@@ -908,15 +908,15 @@ Partial Class Main
         Me.lblLogIt.Size = New System.Drawing.Size(0, 13)
         Me.lblLogIt.TabIndex = 0
         '
-        'Label1
+        'lblAppTitle
         '
-        Me.Label1.AutoSize = True
-        Me.Label1.Font = New System.Drawing.Font("Microsoft Sans Serif", 16.0!)
-        Me.Label1.Location = New System.Drawing.Point(31, 37)
-        Me.Label1.Name = "Label1"
-        Me.Label1.Size = New System.Drawing.Size(208, 26)
-        Me.Label1.TabIndex = 0
-        Me.Label1.Text = "My Health Snapshot"
+        Me.lblAppTitle.AutoSize = True
+        Me.lblAppTitle.Font = New System.Drawing.Font("Microsoft Sans Serif", 16.0!)
+        Me.lblAppTitle.Location = New System.Drawing.Point(31, 37)
+        Me.lblAppTitle.Name = "lblAppTitle"
+        Me.lblAppTitle.Size = New System.Drawing.Size(208, 26)
+        Me.lblAppTitle.TabIndex = 0
+        Me.lblAppTitle.Text = "My Health Snapshot"
         '
         'FileToolStripMenuItem
         '
@@ -949,10 +949,10 @@ Partial Class Main
         Me.QuitToolStripMenuItem.Size = New System.Drawing.Size(100, 22)
         Me.QuitToolStripMenuItem.Text = "Quit"
         '
-        'OpenFileDialog1
+        'OpenPicFileDialog
         '
-        Me.OpenFileDialog1.Filter = "Image Files |*.jpg;*.gif;*.png;*.tif"
-        Me.OpenFileDialog1.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.UserProfile)
+        Me.OpenPicFileDialog.Filter = "Image Files |*.jpg;*.gif;*.png;*.tif"
+        Me.OpenPicFileDialog.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.UserProfile)
         '
         'MainMenu
         '
@@ -965,7 +965,7 @@ Partial Class Main
         '
         'FileMenuItem
         '
-        Me.FileMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileOpenMenuItem, Me.FilePrintMenuItem, Me.FileSabeMenuItem, Me.FileExitMenuItem})
+        Me.FileMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileOpenMenuItem, Me.FilePrintMenuItem, Me.FileSaveMenuItem, Me.FileExitMenuItem})
         Me.FileMenuItem.Name = "FileMenuItem"
         Me.FileMenuItem.Size = New System.Drawing.Size(37, 20)
         Me.FileMenuItem.Text = "&File"
@@ -995,12 +995,12 @@ Partial Class Main
         Me.FilePrintMenuItem.Size = New System.Drawing.Size(158, 22)
         Me.FilePrintMenuItem.Text = "&Print to Browser"
         '
-        'FileSabeMenuItem
+        'FileSaveMenuItem
         '
-        Me.FileSabeMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SaveMySSMenuItem, Me.SaveOtherSSMenuItem})
-        Me.FileSabeMenuItem.Name = "FileSabeMenuItem"
-        Me.FileSabeMenuItem.Size = New System.Drawing.Size(158, 22)
-        Me.FileSabeMenuItem.Text = "&Save"
+        Me.FileSaveMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SaveMySSMenuItem, Me.SaveOtherSSMenuItem})
+        Me.FileSaveMenuItem.Name = "FileSaveMenuItem"
+        Me.FileSaveMenuItem.Size = New System.Drawing.Size(158, 22)
+        Me.FileSaveMenuItem.Text = "&Save"
         '
         'SaveMySSMenuItem
         '
@@ -1069,12 +1069,12 @@ Partial Class Main
         Me.SaveFileDialog1.DefaultExt = "dat"
         Me.SaveFileDialog1.Filter = "Binary Data Files (*.dat) |*.dat"
         '
-        'OpenFileDialog2
+        'OpenRecordFileDialog
         '
-        Me.OpenFileDialog2.DefaultExt = "dat"
-        Me.OpenFileDialog2.FileName = "MyHRFile.dat"
-        Me.OpenFileDialog2.Filter = "Binary Data Files (*.dat) |*.dat"
-        Me.OpenFileDialog2.FilterIndex = 2
+        Me.OpenRecordFileDialog.DefaultExt = "dat"
+        Me.OpenRecordFileDialog.FileName = "MyHRFile.dat"
+        Me.OpenRecordFileDialog.Filter = "Binary Data Files (*.dat) |*.dat"
+        Me.OpenRecordFileDialog.FilterIndex = 2
         '
         'TabCtrl
         '
@@ -1805,7 +1805,7 @@ Partial Class Main
         Me.ClientSize = New System.Drawing.Size(999, 722)
         Me.Controls.Add(Me.TabCtrl)
         Me.Controls.Add(Me.lblLogIt)
-        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.lblAppTitle)
         Me.Controls.Add(Me.GrpMyPersonalInfo)
         Me.Controls.Add(Me.MainMenu)
         Me.ForeColor = System.Drawing.Color.DarkSlateGray

@@ -57,7 +57,7 @@ Public Class StartTests
         Ui.Run(Sub()
                    Dim main = Shown()
                    main.DateTimePicDoB.Value = Today.AddYears(-40).AddDays(1)
-                   Assert.Equal("39", main.Label9.Text)
+                   Assert.Equal("39", main.lblAgeYears.Text)
                    For Each pair In {({"m", "Male"}), ({"f", "Female"}), ({"x", ""})}
                        main.cmbGender.Text = pair(0)
                        Ui.Raise(main.cmbGender, "OnLeave", EventArgs.Empty)
