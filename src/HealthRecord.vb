@@ -79,8 +79,7 @@ Public Class HealthRecord
             ' The birthday is taken at midnight, so it counts from its first moment. Example: born
             ' on 15 June, asked on 14 June, the year count drops by one.
             If todayDOB > DateAndTime.Now Then lsYear -= 1
-            Dim lsAge As Integer = Convert.ToInt32(lsYear)
-            Return lsAge
+            Return lsYear
         End Get
     End Property
 

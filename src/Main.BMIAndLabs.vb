@@ -8,7 +8,6 @@ Partial Public Class Main
         'Drag and drop handler routine for lvBMI listview.   
 
         Dim filenames() As String
-        Dim tempstr As String
         Dim our_extension As String
         Dim rec_count As Integer
         Dim BMIRec As BMIRecord
@@ -25,7 +24,6 @@ Partial Public Class Main
             Exit Sub
         End If
 
-        tempstr = System.IO.Path.GetFileName(filenames(0))
         our_extension = System.IO.Path.GetExtension(filenames(0))
 
         If UCase(our_extension) <> ".CSV" Then
@@ -240,14 +238,11 @@ Partial Public Class Main
     '*******************************************************************************
     Private Sub BMILoadFieldsToRecord(ByRef BMIRec As BMIRecord)
         'Pull fields from BMI form (DialogBMIForm) into a BMIRec
-        Dim Dbfdat As DialogBMIForm
         Dim OutStr As System.Text.StringBuilder
 
-        Dbfdat = DialogBMIForm
-
         With BMIRec
-            .BMIDateTime = fnFormDateTime(Dbfdat.dtpBMIDate.Value, Dbfdat.dtpBMITime.Value)
-            With Dbfdat.txtBMIWeight
+            .BMIDateTime = fnFormDateTime(DialogBMIForm.dtpBMIDate.Value, DialogBMIForm.dtpBMITime.Value)
+            With DialogBMIForm.txtBMIWeight
                 ' In Visual Basic an empty string equals Nothing, so an empty box also stores -1.
                 If .Text = Nothing Then
                     BMIRec.BMIWeight = -1
@@ -255,24 +250,23 @@ Partial Public Class Main
                     BMIRec.BMIWeight = CInt(.Text)
                 End If
             End With
-            With Dbfdat.txtBMIHeightFeet
+            With DialogBMIForm.txtBMIHeightFeet
                 If .Text = Nothing Then
                     BMIRec.BMIHeightFt = -1
                 Else
                     BMIRec.BMIHeightFt = CInt(.Text)
                 End If
             End With
-            With Dbfdat.txtBMIHeightInches
+            With DialogBMIForm.txtBMIHeightInches
                 If .Text = Nothing Then
                     BMIRec.BMIHeightIn = -1
                 Else
                     BMIRec.BMIHeightIn = CInt(.Text)
                 End If
             End With
-            BMIRec.BMIComment = Dbfdat.txtBMIComment.Text
+            BMIRec.BMIComment = DialogBMIForm.txtBMIComment.Text
 
         End With
-        Dbfdat = Nothing
 
         ' This summary goes only to the console and is not shown to the user.
         OutStr = New System.Text.StringBuilder("The Record looks like this: " & Environment.NewLine & Environment.NewLine)
@@ -506,7 +500,6 @@ Partial Public Class Main
 
 
         Dim FileName() As String
-        Dim tempstr As String
         Dim our_extension As String
         Dim rec_count As Integer
         Dim LabsRec As LabsRecord
@@ -523,7 +516,6 @@ Partial Public Class Main
             Exit Sub
         End If
 
-        tempstr = System.IO.Path.GetFileName(FileName(0))
         our_extension = System.IO.Path.GetExtension(FileName(0))
 
         If UCase(our_extension) <> ".CSV" Then
@@ -609,7 +601,7 @@ Partial Public Class Main
                                 ' long-form description form (ie "Lab" input from data
                                 ' entry form, "Lab - A Test, e.g. Blood Test" from a CSV file, etc)
 
-                                If fnProcTypeShrink(currentRecord(2).ToString) = Nothing Then
+                                If fnProcTypeShrink(currentRecord(2)) = Nothing Then
                                     ' The type is rejected when its first word is no ProcTypes key.
                                     If fnSkipOrContinue("Record #" & rec_count & " is an unknown type (e.g. Lab, Scan, Procedure, Vaccine, Other).") <> Windows.Forms.DialogResult.OK Then Exit Sub
                                     isRecordBad = True
@@ -617,7 +609,7 @@ Partial Public Class Main
                                 Else
                                     ' The type is stored in its short form, like entries from the
                                     ' dialog.
-                                    .LabsType = fnProcTypeShrink(currentRecord(2).ToString)
+                                    .LabsType = fnProcTypeShrink(currentRecord(2))
                                 End If
 
                             Case 3 'Labs Description (Empty check)
@@ -628,7 +620,7 @@ Partial Public Class Main
                                     isRecordBad = True
                                     Exit For
                                 Else
-                                    .LabsDesc = currentRecord(3).ToString
+                                    .LabsDesc = currentRecord(3)
                                 End If
 
                             Case 4 'Comment
@@ -711,19 +703,13 @@ Partial Public Class Main
     '*******************************************************************************
     Private Sub LabsLoadFieldsToRecord(ByRef LabsRec As LabsRecord)
         'Pull fields from Labs form (DialogLabsForm) into a LabsRec
-        Dim Dlfdat As DialogLabsForm
-
-        Dlfdat = DialogLabsForm
-
         With LabsRec
-            .LabsDateTime = fnFormDateTime(Dlfdat.dtpLabsDate.Value, Dlfdat.dtpLabsTime.Value)
+            .LabsDateTime = fnFormDateTime(DialogLabsForm.dtpLabsDate.Value, DialogLabsForm.dtpLabsTime.Value)
             ' The dialog's type text is stored in the short form returned by fnProcTypeShrink.
-            .LabsType = fnProcTypeShrink(Dlfdat.cmbLabsType.Text).ToString()
-            .LabsDesc = Dlfdat.txtLabsDesc.Text
-            .LabsComment = Dlfdat.txtLabsComment.Text
+            .LabsType = fnProcTypeShrink(DialogLabsForm.cmbLabsType.Text).ToString()
+            .LabsDesc = DialogLabsForm.txtLabsDesc.Text
+            .LabsComment = DialogLabsForm.txtLabsComment.Text
         End With
-
-        Dlfdat = Nothing
 
     End Sub
     '*******************************************************************************

@@ -16,9 +16,6 @@ Imports System.Drawing.Imaging
 Partial Public Class Main
     Inherits System.Windows.Forms.Form
 
-#Region "Declarations"
-#End Region
-
     '********************************************************************************************************************
     'Heavily used data processing functions
     '********************************************************************************************************************
@@ -28,9 +25,7 @@ Partial Public Class Main
     '********************************************************************************************************************
     Public Function fnFormDateTime(ByVal InDate As Date, ByRef InTime As Date) As Date
         Dim sDateTime As String = InDate.ToString("dd-MMM-yyyy") + " " + InTime.ToString("HH:mm")
-        Dim datDateTime As Date
-        datDateTime = CDate(sDateTime)
-        Return datDateTime
+        Return CDate(sDateTime)
     End Function
     '********************************************************************************************************************
     'Drag - Drop Skip or Presence of critical bad or incorrect data or formatting 
@@ -42,13 +37,11 @@ Partial Public Class Main
         sCriticalMsg.Append("Press 'OK' to continue processing file and skip this record or" + Environment.NewLine)
         sCriticalMsg.Append("Press 'Cancel' to abort the drag and drop (import) process.")
 
-        Dim intMessageBoxResult As DialogResult = MessageBox.Show(sCriticalMsg.ToString(), _
-                                                        "Drag-Drop File Format or Data Issue found", _
-                                                        MessageBoxButtons.OKCancel, _
-                                                        MessageBoxIcon.Exclamation, _
-                                                        MessageBoxDefaultButton.Button1)
-
-        Return intMessageBoxResult
+        Return MessageBox.Show(sCriticalMsg.ToString(), _
+                               "Drag-Drop File Format or Data Issue found", _
+                               MessageBoxButtons.OKCancel, _
+                               MessageBoxIcon.Exclamation, _
+                               MessageBoxDefaultButton.Button1)
 
         'if CANCEL pressed = Windows.Forms.DialogResult.CANCEL
     End Function

@@ -351,8 +351,7 @@ Partial Public Class Main
     End Sub
 
     Private Sub btnAddMed_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddMed.Click
-        Dim va As DialogMedsForm = DialogMedsForm
-        With va
+        With DialogMedsForm
             .ResetForm()
             .ShowDialog()
             If .DialogResult = Windows.Forms.DialogResult.OK Then
@@ -374,7 +373,6 @@ Partial Public Class Main
         sfiles = e.Data.GetData(DataFormats.FileDrop)
 
         'initialize vars for checking that file drop is allowed
-        Dim sname As String
         Dim sext As String
         Dim fndirty As Boolean
 
@@ -383,7 +381,6 @@ Partial Public Class Main
             MessageBox.Show("Only one file may be drag-dropped at a time, please try again.", "Drag & Drop of Multiple files disallowed", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Exit Sub
         Else 'procede with processing single file
-            sname = Path.GetFileName(sfiles(0))
             sext = Path.GetExtension(sfiles(0))
             If UCase(sext) <> ".CSV" Then
                 'Wrong file type, abort dragdrop

@@ -206,7 +206,6 @@ Partial Public Class Main
         Dim AllData() As String
         Dim DropCount As Integer
 
-        Dim FileName As String
         Dim FileType As String
 
         AllData = CType(e.Data.GetData(DataFormats.FileDrop), String())
@@ -218,7 +217,6 @@ Partial Public Class Main
             Exit Sub
         End If
 
-        FileName = System.IO.Path.GetFileName(AllData(0))
         FileType = System.IO.Path.GetExtension(AllData(0))
 
         ' UCase makes the extension check case-insensitive, so ".csv" and ".Csv" are accepted. A

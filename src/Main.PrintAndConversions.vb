@@ -26,8 +26,6 @@ Partial Public Class Main
 
         Dim sbBmiOut As StringBuilder
         Dim sbVitalsOut As StringBuilder
-        Dim sbSocOut As StringBuilder
-        Dim sbPregOut As StringBuilder
         Dim sbLabsOut As StringBuilder
         Dim sbAllergies As StringBuilder
         Dim strSex As String
@@ -476,10 +474,7 @@ Partial Public Class Main
     ''' 8 characters and 7 bytes give 12. A Nothing array makes Convert throw ArgumentNullException.
     ''' </summary>
     Public Function CvtByteAtoBase64(ByRef ByteA() As Byte) As String
-        Dim strHoldme As String
-        strHoldme = Convert.ToBase64String(ByteA)
-
-        Return strHoldme
+        Return Convert.ToBase64String(ByteA)
     End Function
 
     ''' <summary>

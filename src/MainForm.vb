@@ -444,8 +444,7 @@ Partial Public Class Main
         '------------------------------------------------
         '   read back the recently copied form fields
         '------------------------------------------------
-        Dim thisRecord As New HealthRecord
-        thisRecord = Me.HR(0)
+        Dim thisRecord As HealthRecord = Me.HR(0)
 
         '-------------------------------------------------
         '   make sure we have at least last/First names
@@ -523,7 +522,7 @@ Partial Public Class Main
             VCardText.Append("PHOTO;TYPE=JPEG;ENCODING=BASE64:" & _
                              Environment.NewLine)
             VCardText.Append(CvtByteAtoBase64(.PhotoId))
-            VCardText.Append(String.Empty & Environment.NewLine)
+            VCardText.Append(Environment.NewLine)
 
             VCardText.Append("END:VCARD" & Environment.NewLine)
 

@@ -81,7 +81,7 @@ Public Class PackageItem
 
         ' utilize JSON assembly/object and desreialize into List<T>
         Dim jser As JavaScriptSerializer = New JavaScriptSerializer()
-        Dim pkgs As List(Of PackageItem) = New List(Of PackageItem)()
+        Dim pkgs As List(Of PackageItem)
         ' response goes into pkgs
         Try
             pkgs = jser.Deserialize(Of List(Of PackageItem))(lsContents)
