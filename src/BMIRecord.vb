@@ -33,12 +33,12 @@ Public Class BMIRecord
     Public ReadOnly Property BMIHeight() As Integer
         Get
             Dim lsHeightIn As Integer
-            Dim lsHeightFt As Integer
+            Dim lsHeight As Integer
             ' -1 marks an unknown part. Unknown inches count as zero, but unknown feet make the
             ' whole height -1. Example: 5 ft 10 in gives 70.
             If BMIHeightIn = -1 Then lsHeightIn = 0 Else lsHeightIn = BMIHeightIn
-            If BMIHeightFt = -1 Then lsHeightFt = -1 Else lsHeightFt = (BMIHeightFt * 12) + lsHeightIn
-            Return lsHeightFt
+            If BMIHeightFt = -1 Then lsHeight = -1 Else lsHeight = (BMIHeightFt * 12) + lsHeightIn
+            Return lsHeight
         End Get
     End Property
 

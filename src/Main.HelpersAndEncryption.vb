@@ -46,7 +46,7 @@ Partial Public Class Main
         'if CANCEL pressed = Windows.Forms.DialogResult.CANCEL
     End Function
     '********************************************************************************************************************
-    'Get the number of PORT Field values to process
+    'Get the last record index to print from a print count field
     '********************************************************************************************************************
     Private Function fnGetPrtLimit(ByRef PField As String, ByVal PCount As Integer) As Integer
 
@@ -72,7 +72,7 @@ Partial Public Class Main
             Dim f As BinaryFormatter = New BinaryFormatter()
 
             Using fs As New FileStream(strf, FileMode.Create)
-                Using cs As CryptoStream = New CryptoStream(fs, des.CreateEncryptor(SKeyA, SIVA), CryptoStreamMode.Write)
+                Using cs As CryptoStream = New CryptoStream(fs, des.CreateEncryptor(DesKey, DesIV), CryptoStreamMode.Write)
                     f.Serialize(cs, HR)
                 End Using
             End Using
@@ -92,7 +92,7 @@ Partial Public Class Main
             Dim des As DES = New DESCryptoServiceProvider()
 
             Using fs As New FileStream(strf, FileMode.Open, FileAccess.Read)
-                Using cs As New CryptoStream(fs, des.CreateDecryptor(SKeyA, SIVA), CryptoStreamMode.Read)
+                Using cs As New CryptoStream(fs, des.CreateDecryptor(DesKey, DesIV), CryptoStreamMode.Read)
                     Dim f As BinaryFormatter = New BinaryFormatter()
                     f.Binder = New HealthRecordBinder()
                     HR = CType(f.Deserialize(cs), List(Of HealthRecord))

@@ -41,7 +41,7 @@ Public Class PackageItem
         Dim lsFormat As String = "json"
         Dim lsUserID As String = "YOUR_USER_ID"  ' note that user (id) could be passed as parm to this function as well
         ' The product name is sent wrapped in double quotes.
-        Dim lsProdParm As String = Chr(34) & Uri.EscapeDataString(ProdName) & Chr(34)
+        Dim lsProdParm As String = ControlChars.Quote & Uri.EscapeDataString(ProdName) & ControlChars.Quote
         Dim lsRqUrl As String = lsServer & "?user=" & lsUserID & "&format=" & lsFormat & "&prod=" & lsProdParm
         ' call the webserver and retrieve info
         Dim lsContents As String = Nothing
